@@ -22,7 +22,7 @@ Public Partial Class FormConfig
 		ckWindow.Checked = SepWindow
 		ckUsePlayer.Checked = UsePlayer
 		ckAutoStart.Checked = AutoStart
-		nmZone.Value = CInt(MyHost.GetSetting(PluginFileName,"PluginZone","0"))
+		nmZone.Value = Math.Max(nmZone.Minimum, CInt(MyHost.GetSetting(PluginFileName,"PluginZone","0")))
 	End Sub
 	
 	Private Sub ButOKClick(sender As Object, e As EventArgs) Handles butOK.Click

@@ -110,6 +110,7 @@ Public Class PluginEncoder
         encLocation = System.IO.Path.Combine(AppPath, "encoders\")
         StationName = MyHost.GetSetting("settings_general", "StationName", "0")
         StationSlogan = MyHost.GetSetting("settings_general", "StationSlogan", "0")
+        EncoderList = ClassUtils.LoadEncodersList("Plugin_Encoders_List.xml")
 
         ' An unreadable stored value leaves the Var default in place: AutoStart True, SepWindow
         ' False, UsePlayer True.
