@@ -150,6 +150,8 @@ Public Class PluginEncoder
             UsePlayer = CBool(MyHost.GetSetting(PluginFileName, "UsePlayer", "True"))
         Catch
         End Try
+
+        If AutoStart Then RunAction("StartAllEncoders", Nothing)
     End Sub
 
     ''' <summary>

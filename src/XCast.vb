@@ -16,6 +16,13 @@ Public Class XCast
     ''' </summary>
     Friend Running As Boolean
 
+    ''' <summary>
+    ''' The settings of the latest start, for reconnecting, and since when the cast is down.
+    ''' </summary>
+    Private settings As ClassUtils.EncoderData
+    Private downSince As Date = Date.MaxValue
+    Private watch As Threading.Timer
+
     Public ReadOnly Property IsConnected As Boolean
         Get
             Return encHandle <> 0 AndAlso BassEnc.BASS_Encode_IsActive(encHandle) = BASSActive.BASS_ACTIVE_PLAYING
@@ -38,6 +45,8 @@ Public Class XCast
         SyncLock Me
             Close()
             Running = True
+            settings = enc
+            If watch Is Nothing Then watch = New Threading.Timer(AddressOf Reconnect, Nothing, 1000, 1000)
             Dim rate As Integer = If(IsNumeric(enc.streamSamplerate), CInt(enc.streamSamplerate), 44100)
             Bass.BASS_RecordInit(-1)
             recHandle = Bass.BASS_RecordStart(rate, 2, BASSFlag.BASS_DEFAULT, recProc, IntPtr.Zero)
@@ -70,6 +79,25 @@ Public Class XCast
         SyncLock Me
             Running = False
             Close()
+            If watch IsNot Nothing Then watch.Dispose()
+            watch = Nothing
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Once a second: a cast that should run but is down is started again once it has been down
+    ''' for its Reconnect seconds; 0 seconds never.
+    ''' </summary>
+    Private Sub Reconnect(state As Object)
+        SyncLock Me
+            If Not Running OrElse settings.reConnect = 0 OrElse IsConnected Then
+                downSince = Date.MaxValue
+            ElseIf downSince = Date.MaxValue Then
+                downSince = Date.Now
+            ElseIf Date.Now >= downSince.AddSeconds(settings.reConnect) Then
+                downSince = Date.MaxValue
+                Connect(settings)
+            End If
         End SyncLock
     End Sub
 

@@ -113,7 +113,7 @@ Public Class StreamingTests
         plugin.RunAction("StartSingleEncoder", {"0"})
         Dim list As ListView = TestHost.Find(Of ListView)(panel, "lvEncoders")
         Assert.True(Icecast.WaitFor(Function() list.Items(0).ImageKey = "caution", 5))
-        plugin.RunAction("StopAllEncoders", {})
+        plugin.RunAction("StopSingleEncoder", {"0"})
         window.Dispose()
     End Sub
 
