@@ -39,7 +39,8 @@ Public Class XCast
     ''' <summary>
     ''' Starts enc's encoder on a new recording channel and casts it to enc's server: Shoutcast
     ''' (0), Shoutcast v2 (1) with the stream ID in the password, or Icecast v2 (2) on the mount
-    ''' point. False, with nothing left running, when the server refuses it.
+    ''' point. False, with no encoder left running, when the server can't be reached or refuses;
+    ''' it is tried again after the encoder's Reconnect seconds.
     ''' </summary>
     Public Function Connect(enc As ClassUtils.EncoderData) As Boolean
         SyncLock Me

@@ -1,8 +1,6 @@
 ' Stand-in for BASS.NET (Bass.Net.dll), which no registry serves: the members the plug-in calls.
 ' There is no sound card here: the recording device is a plain device stand-in that hands silence,
 ' at real-time pace, to the recording callback and to the encoders started on the channel.
-Imports System.Collections.Generic
-Imports System.Diagnostics
 Imports System.Runtime.InteropServices
 Imports System.Threading
 

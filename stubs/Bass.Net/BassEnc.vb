@@ -1,8 +1,6 @@
 ' Stand-in for BASS.NET's encoder add-on (Un4seen.Bass.AddOn.Enc): an encoder is a real process
 ' that reads the channel's PCM on its standard input and writes the stream on its standard output;
 ' a cast sends that stream to a Shoutcast or Icecast server over TCP with their source protocols.
-Imports System.Collections.Generic
-Imports System.Diagnostics
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets

@@ -1,13 +1,8 @@
 ' Stand-in for the radio automation host: loads a plug-in assembly, creates its IPlugin class,
 ' keeps its settings in host_settings.txt beside this program, docks the plug-in's panel and
 ' calls the plug-in's handlers from a menu. Usage: Host.exe path/to/Plugin.dll
-Imports System.Collections.Generic
-Imports System.Drawing
 Imports System.IO
-Imports System.Linq
 Imports System.Reflection
-Imports System.Windows.Forms
-Imports Microsoft.VisualBasic
 Imports rdjInterface
 
 Public Class Host

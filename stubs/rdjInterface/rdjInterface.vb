@@ -1,7 +1,5 @@
 ' Stand-in for the host's interface library (rdjInterface), which no registry serves: only the
 ' types and members that the plug-in and the host stand-in use.
-Imports System.Collections.Generic
-Imports System.Windows.Forms
 
 Public Interface IPlugin
     ReadOnly Property PluginName As String

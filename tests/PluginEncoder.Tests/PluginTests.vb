@@ -38,7 +38,7 @@ Public Class PluginTests
         config.Close()
     End Sub
 
-    <Fact> Public Sub AnEncoderSavedInTheDialogIsListedAndSavedAndAnEditReplacesIt()
+    <Fact> Public Sub AnEncoderSavedInTheDialogIsListedAndSavedAnEditReplacesItAndRemoveDeletesIt()
         Dim plugin As IPlugin = New TestHost().Load()
         Dim panel As EncoderControl = CObj(plugin).LoadGUI()
         Dim window As New Form()
@@ -63,6 +63,11 @@ Public Class PluginTests
         TestHost.Find(Of Button)(details, "butAdd").PerformClick()
         Assert.Equal("Backup", list.Items.Cast(Of ListViewItem).Single().Text)
         Assert.Equal("Backup", ClassUtils.LoadEncodersList("Plugin_Encoders_List.xml").Single().encoderName)
+
+        list.Items(0).Selected = True
+        TestHost.Find(Of ToolStrip)(panel, "toolButtons").Items("butRemove").PerformClick()
+        Assert.Empty(list.Items)
+        Assert.Empty(ClassUtils.LoadEncodersList("Plugin_Encoders_List.xml"))
         window.Dispose()
     End Sub
 
