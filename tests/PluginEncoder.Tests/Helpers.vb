@@ -48,6 +48,15 @@ Public Class TestHost
             .IsEnabled = True, .AutoTitle = "", .AutoTitleOn = True}
     End Function
 
+    ''' <summary>Docks the plug-in's panel in a shown window, as the host does.</summary>
+    Public Shared Function Dock(plugin As IPlugin) As EncoderControl
+        Dim panel As EncoderControl = CObj(plugin).LoadGUI()
+        Dim window As New Form()
+        window.Controls.Add(panel)
+        window.Show()
+        Return panel
+    End Function
+
     Public Shared Function Find(Of T As Control)(parent As Control, name As String) As T
         Return CType(parent.Controls.Find(name, True)(0), T)
     End Function

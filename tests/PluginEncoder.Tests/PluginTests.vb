@@ -40,10 +40,7 @@ Public Class PluginTests
 
     <Fact> Public Sub AnEncoderSavedInTheDialogIsListedAndSavedAnEditReplacesItAndRemoveDeletesIt()
         Dim plugin As IPlugin = New TestHost().Load()
-        Dim panel As EncoderControl = CObj(plugin).LoadGUI()
-        Dim window As New Form()
-        window.Controls.Add(panel)
-        window.Show()
+        Dim panel As EncoderControl = TestHost.Dock(plugin)
         Dim list As ListView = TestHost.Find(Of ListView)(panel, "lvEncoders")
 
         TestHost.Find(Of ToolStrip)(panel, "toolButtons").Items("butAdd").PerformClick()
@@ -68,7 +65,7 @@ Public Class PluginTests
         TestHost.Find(Of ToolStrip)(panel, "toolButtons").Items("butRemove").PerformClick()
         Assert.Empty(list.Items)
         Assert.Empty(ClassUtils.LoadEncodersList("Plugin_Encoders_List.xml"))
-        window.Dispose()
+        panel.FindForm().Dispose()
     End Sub
 
     <Fact> Public Sub WindowModeHoldsThePanelInItsFormAndDockedModeHandsItOut()

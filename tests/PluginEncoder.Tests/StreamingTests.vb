@@ -10,10 +10,7 @@ Public Class StreamingTests
             Dim first As ClassUtils.EncoderData = TestHost.Encoder("One", 2, server.Port, "/one")
             first.streamBitrate = "128"
             Dim plugin As IPlugin = New TestHost().Load(first, TestHost.Encoder("Two", 2, server.Port, "/two"), disabled)
-            Dim panel As EncoderControl = CObj(plugin).LoadGUI()
-            Dim window As New Form()
-            window.Controls.Add(panel)
-            window.Show()
+            Dim panel As EncoderControl = TestHost.Dock(plugin)
 
             plugin.RunAction("StartAllEncoders", {})
             Assert.True(Icecast.WaitFor(Function() server.Mount("/one") IsNot Nothing AndAlso server.Mount("/two") IsNot Nothing, 10))
@@ -36,17 +33,14 @@ Public Class StreamingTests
 
             plugin.RunAction("StopAllEncoders", {})
             Assert.True(Icecast.WaitFor(Function() server.Mount("/two") Is Nothing, 10))
-            window.Dispose()
+            panel.FindForm().Dispose()
         End Using
     End Sub
 
     <Fact> Public Sub ThePanelStartsRestartsAnEditAndStopsTheSelectedEncoder()
         Using server As New Icecast()
             Dim plugin As IPlugin = New TestHost().Load(TestHost.Encoder("Main", 2, server.Port, "/main"))
-            Dim panel As EncoderControl = CObj(plugin).LoadGUI()
-            Dim window As New Form()
-            window.Controls.Add(panel)
-            window.Show()
+            Dim panel As EncoderControl = TestHost.Dock(plugin)
             Dim list As ListView = TestHost.Find(Of ListView)(panel, "lvEncoders")
             Dim tools As ToolStrip = TestHost.Find(Of ToolStrip)(panel, "toolButtons")
             list.Items(0).Selected = True
@@ -63,7 +57,7 @@ Public Class StreamingTests
             list.Items(0).Selected = True
             tools.Items("butStop").PerformClick()
             Assert.True(Icecast.WaitFor(Function() server.Mount("/main") Is Nothing, 10))
-            window.Dispose()
+            panel.FindForm().Dispose()
         End Using
     End Sub
 
@@ -106,15 +100,12 @@ Public Class StreamingTests
             port = server.Port
         End Using
         Dim plugin As IPlugin = New TestHost().Load(TestHost.Encoder("Gone", 2, port, "/gone"))
-        Dim panel As EncoderControl = CObj(plugin).LoadGUI()
-        Dim window As New Form()
-        window.Controls.Add(panel)
-        window.Show()
+        Dim panel As EncoderControl = TestHost.Dock(plugin)
         plugin.RunAction("StartSingleEncoder", {"0"})
         Dim list As ListView = TestHost.Find(Of ListView)(panel, "lvEncoders")
         Assert.True(Icecast.WaitFor(Function() list.Items(0).ImageKey = "caution", 5))
         plugin.RunAction("StopSingleEncoder", {"0"})
-        window.Dispose()
+        panel.FindForm().Dispose()
     End Sub
 
 End Class
