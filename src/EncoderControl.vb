@@ -88,7 +88,7 @@ Partial Public Class EncoderControl
     Private Sub butRemove_Click(sender As Object, e As EventArgs) Handles butRemove.Click
         Dim index As Integer = SelectedEncoder()
         If index < 0 Then Return
-        If EncoderList(index).XCast IsNot Nothing Then EncoderList(index).XCast.Disconnect()
+        DisconnectEncoder(index)
         EncoderList.RemoveAt(index)
         If ClassUtils.SaveEncodersList(EncoderList, "Plugin_Encoders_List.xml") Then LoadEncoders()
     End Sub

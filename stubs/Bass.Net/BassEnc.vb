@@ -88,14 +88,14 @@ Namespace AddOn.Enc
             Dim client As New TcpClient()
             Try
                 Dim port As Integer = CInt(encoder.Server.Substring(colon + 1))
-                Dim request As New StringBuilder()
+                Dim request As String
                 If encoder.Mount Is Nothing Then
                     port += 1
-                    request.Append(pass & vbCrLf)
+                    request = pass & vbCrLf
                 Else
                     Dim login As String = If(pass.Contains(":"), pass, "source:" & pass)
-                    request.Append("SOURCE " & encoder.Mount & " HTTP/1.0" & vbCrLf)
-                    request.Append("Authorization: Basic " & Convert.ToBase64String(Encoding.UTF8.GetBytes(login)) & vbCrLf)
+                    request = "SOURCE " & encoder.Mount & " HTTP/1.0" & vbCrLf &
+                        "Authorization: Basic " & Convert.ToBase64String(Encoding.UTF8.GetBytes(login)) & vbCrLf
                 End If
                 If Not client.ConnectAsync(encoder.Server.Substring(0, colon), port).Wait(5000) Then Throw New TimeoutException()
                 client.ReceiveTimeout = 5000
@@ -108,11 +108,11 @@ Namespace AddOn.Enc
                     If(encoder.Mount Is Nothing, "", "ice-description: " & desc & vbCrLf) & headers & vbCrLf
                 If encoder.Mount Is Nothing Then
                     ' Shoutcast answers the password before it reads the stream's fields.
-                    Send(stream, request.ToString())
+                    Send(stream, request)
                     If Not ReadLine(stream).StartsWith("OK2") Then Throw New IOException("Password refused")
                     Send(stream, fields)
                 Else
-                    Send(stream, request.ToString() & fields)
+                    Send(stream, request & fields)
                     If Not ReadLine(stream).Contains(" 200") Then Throw New IOException("Source refused")
                 End If
                 encoder.Attach(client)

@@ -57,6 +57,11 @@ Public Class TestHost
         Return panel
     End Function
 
+    ''' <summary>A double-click on the list, as a user opens an encoder.</summary>
+    Public Shared Sub DoubleClick(list As ListView)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
+    End Sub
+
     Public Shared Function Find(Of T As Control)(parent As Control, name As String) As T
         Return CType(parent.Controls.Find(name, True)(0), T)
     End Function

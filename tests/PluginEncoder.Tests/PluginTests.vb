@@ -53,7 +53,7 @@ Public Class PluginTests
         Assert.Equal("Main", ClassUtils.LoadEncodersList("Plugin_Encoders_List.xml").Single().encoderName)
 
         list.Items(0).Selected = True
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
+        TestHost.DoubleClick(list)
         details = TestHost.OpenForm(Of FormEncoderDetails)()
         Assert.Equal("127.0.0.1", TestHost.Find(Of TextBox)(details, "txtIp").Text)
         TestHost.Find(Of TextBox)(details, "txtEncName").Text = "Backup"

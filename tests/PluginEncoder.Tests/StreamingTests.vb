@@ -48,7 +48,7 @@ Public Class StreamingTests
             tools.Items("butPlay").PerformClick()
             Assert.True(Icecast.WaitFor(Function() server.Mount("/main") IsNot Nothing, 10))
 
-            GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
+            TestHost.DoubleClick(list)
             Dim details As FormEncoderDetails = TestHost.OpenForm(Of FormEncoderDetails)()
             TestHost.Find(Of TextBox)(details, "txtStreamName").Text = "Renamed"
             TestHost.Find(Of Button)(details, "butAdd").PerformClick()
