@@ -16,11 +16,12 @@ Public Class Host
     Public Property ReloadZones As Boolean Implements IHost.ReloadZones
 
     <STAThread()> Public Shared Sub Main(args As String())
+        ' As a host on .NET does, an exception that a handler lets out is reported and the host goes on.
+        AddHandler Application.ThreadException, Sub(sender, e) MsgBox(e.Exception.Message, MsgBoxStyle.Critical)
         Application.Run(New Host(args(0)))
     End Sub
 
     Public Sub New(pluginPath As String)
-        Text = "Host"
         ClientSize = New Size(640, 480)
         settings("settings_general" & vbTab & "StationName") = "My Station"
         settings("settings_general" & vbTab & "StationSlogan") = "The best music"
@@ -40,6 +41,7 @@ Public Class Host
         Dim pluginType As Type = Assembly.LoadFrom(pluginPath).GetTypes().First(Function(t) GetType(IPlugin).IsAssignableFrom(t))
         plugin = CType(Activator.CreateInstance(pluginType), IPlugin)
         plugin.Initialize(Me)
+        Text = String.Format("Host - {0} {1}: {2} (zone {3})", plugin.PluginTitle, plugin.PluginVersion, plugin.PluginDescription, plugin.PluginZone)
         ' LoadGUI is no member of IPlugin: the host finds it late-bound.
         Dim panel As Control = CObj(plugin).LoadGUI()
         If panel IsNot Nothing Then

@@ -38,7 +38,7 @@ Public Class PluginTests
         config.Close()
     End Sub
 
-    <Fact> Public Sub AnEncoderSavedInTheDialogIsListedAndSavedAnEditReplacesItAndRemoveDeletesIt()
+    <Fact> Public Sub AnEncoderSavedInTheDialogIsListedAndSavedAnEditReplacesItABadPortChangesNothingAndRemoveDeletesIt()
         Dim plugin As IPlugin = New TestHost().Load()
         Dim panel As EncoderControl = TestHost.Dock(plugin)
         Dim list As ListView = TestHost.Find(Of ListView)(panel, "lvEncoders")
@@ -57,6 +57,11 @@ Public Class PluginTests
         details = TestHost.OpenForm(Of FormEncoderDetails)()
         Assert.Equal("127.0.0.1", TestHost.Find(Of TextBox)(details, "txtIp").Text)
         TestHost.Find(Of TextBox)(details, "txtEncName").Text = "Backup"
+        TestHost.Find(Of TextBox)(details, "txtPort").Text = "abc"
+        Assert.Throws(Of InvalidCastException)(Sub() TestHost.Find(Of Button)(details, "butAdd").PerformClick())
+        Assert.Equal("Main", list.Items.Cast(Of ListViewItem).Single().Text)
+        Assert.Equal("Main", ClassUtils.LoadEncodersList("Plugin_Encoders_List.xml").Single().encoderName)
+        TestHost.Find(Of TextBox)(details, "txtPort").Text = "8000"
         TestHost.Find(Of Button)(details, "butAdd").PerformClick()
         Assert.Equal("Backup", list.Items.Cast(Of ListViewItem).Single().Text)
         Assert.Equal("Backup", ClassUtils.LoadEncodersList("Plugin_Encoders_List.xml").Single().encoderName)
