@@ -19,12 +19,12 @@ Public Partial Class EncoderForm
 	End Sub
 	
 	''' <summary>
-	''' Closing is always cancelled and the window only hidden, so the form lives on and a tray
-	''' click can show it again.
+	''' A user's close is cancelled and the window only hidden, so the form lives on and a tray
+	''' click can show it again; any other close, such as the application's exit or a shutdown, goes on.
 	''' </summary>
 	Sub EncoderFormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		Me.Visible=False
-		e.Cancel=True
+		e.Cancel=(e.CloseReason = CloseReason.UserClosing)
 	End Sub
 	
 End Class

@@ -284,7 +284,7 @@ Partial Class FormEncoderDetails
 		'
 		Me.nmReconnect.Location = New System.Drawing.Point(125, 418)
 		Me.nmReconnect.Maximum = New Decimal(New Integer() {100000, 0, 0, 0})
-		Me.nmReconnect.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+		Me.nmReconnect.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
 		Me.nmReconnect.Name = "nmReconnect"
 		Me.nmReconnect.Size = New System.Drawing.Size(60, 20)
 		Me.nmReconnect.TabIndex = 15

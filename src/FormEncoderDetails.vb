@@ -167,9 +167,14 @@ Partial Public Class FormEncoderDetails
 		newEncoder.streamBitrate = comboBitrate.SelectedItem.ToString
 		newEncoder.streamSamplerate = txtSampleRate.Text
 		newEncoder.serverIP = txtIp.Text
-		' The port is parsed before Var.EncoderList is touched, so text CInt cannot convert stops
-		' the save with the list unchanged.
-		newEncoder.serverPort = CInt(txtPort.Text)
+		' The port is parsed before Var.EncoderList is touched, so text CInt cannot convert is
+		' reported and the save stops with the list unchanged.
+		Try
+			newEncoder.serverPort = CInt(txtPort.Text)
+		Catch ex As Exception
+			MsgBox("Port: " & ex.Message, 16, PluginFileName)
+			Return
+		End Try
 		newEncoder.serverPass = txtPass.Text
 		newEncoder.serverUser = txtUser.Text
 		newEncoder.streamID = nmStreamID.Value

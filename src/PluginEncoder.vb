@@ -216,30 +216,30 @@ Public Class PluginEncoder
     Private Function RunAction(ActionName As String, ByVal args() As String) As Boolean Implements rdjInterface.IPlugin.RunAction
         Select Case ActionName
             Case "StartAllEncoders"
-                ' The list is reloaded first so the loop covers the current encoders; any
-                ' exception ends the loop and is swallowed, leaving later encoders unstarted.
+                ' The list is reloaded first so the loop covers the current encoders; an encoder
+                ' whose start throws is passed over and the later ones are still started.
                 MyEncoder.LoadEncoders()
-                Try
-                    For Encoder As Integer = 0 To EncoderList.Count - 1
+                For Encoder As Integer = 0 To EncoderList.Count - 1
+                    Try
                         MyEncoder.StartEncoder(Encoder)
-                    Next
-                Catch ex As Exception
-                End Try
+                    Catch ex As Exception
+                    End Try
+                Next
 
             Case "StopAllEncoders"
-                Try
-                    For Encoder As Integer = 0 To EncoderList.Count - 1
+                For Encoder As Integer = 0 To EncoderList.Count - 1
+                    Try
                         ' Encoders without an XCast have never been set up for casting and are
-                        ' passed over.
+                        ' passed over; one that is down and waiting to reconnect is stopped too.
                         If IsNothing(EncoderList.Item(Encoder).XCast) = False Then
-                            If EncoderList.Item(Encoder).XCast.IsConnected Then
+                            If EncoderList.Item(Encoder).XCast.Running Then
                                 EncoderList.Item(Encoder).XCast.Disconnect()
                             End If
                             MyEncoder.LoadEncoders()
                         End If
-                    Next
-                Catch ex As Exception
-                End Try
+                    Catch ex As Exception
+                    End Try
+                Next
 
             Case "StartSingleEncoder"
                 ' IsNumeric also accepts text such as "1.7", which CInt rounds to encoder 2.

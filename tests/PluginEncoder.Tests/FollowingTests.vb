@@ -42,7 +42,7 @@ Public Class FollowingTests
         End Using
     End Sub
 
-    <Fact> Public Sub ADroppedEncoderReconnectsAfterItsSecondsAndAStoppedOneStaysStopped()
+    <Fact> Public Sub ADroppedEncoderReconnectsAfterItsSecondsAndOneStoppedSingleOrByStopAllStaysStopped()
         Using server As New Icecast()
             Dim dropped As ClassUtils.EncoderData = TestHost.Encoder("Dropped", 2, server.Port, "/dropped")
             dropped.reConnect = 3
@@ -59,7 +59,17 @@ Public Class FollowingTests
             Assert.Null(server.Mount("/dropped"))
             Assert.True(Icecast.WaitFor(Function() server.Mount("/dropped") IsNot Nothing, 10))
             Assert.Null(server.Mount("/stopped"))
+
+            ' Stop All also stops an encoder that is down and waiting to reconnect.
+            server.Stop()
+            Dim list As ListView = TestHost.Find(Of ListView)(TestHost.Dock(plugin), "lvEncoders")
+            Assert.True(Icecast.WaitFor(Function() list.Items(0).ImageKey = "caution", 10))
             plugin.RunAction("StopAllEncoders", {})
+            Assert.True(Icecast.WaitFor(Function() list.Items(0).ImageKey = "offline", 5))
+            server.Start()
+            TestHost.Pump(4000)
+            Assert.Null(server.Mount("/dropped"))
+            list.FindForm().Dispose()
         End Using
     End Sub
 

@@ -62,6 +62,22 @@ Public Class TestHost
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Clicks the button and closes the message box it shows; the box's caption, or Nothing.</summary>
+    Public Shared Function ClickPastMessage(button As Button) As String
+        Dim caption As String = Nothing
+        Dim closer As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    closer.Stop()
+                                    Dim box As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                    caption = box.Text
+                                    box.Close()
+                                End Sub
+        closer.Start()
+        button.PerformClick()
+        closer.Stop()
+        Return caption
+    End Function
+
     Public Shared Function Find(Of T As Control)(parent As Control, name As String) As T
         Return CType(parent.Controls.Find(name, True)(0), T)
     End Function

@@ -58,7 +58,8 @@ Public Class PluginTests
         Assert.Equal("127.0.0.1", TestHost.Find(Of TextBox)(details, "txtIp").Text)
         TestHost.Find(Of TextBox)(details, "txtEncName").Text = "Backup"
         TestHost.Find(Of TextBox)(details, "txtPort").Text = "abc"
-        Assert.Throws(Of InvalidCastException)(Sub() TestHost.Find(Of Button)(details, "butAdd").PerformClick())
+        Assert.Equal("PluginEncoder", TestHost.ClickPastMessage(TestHost.Find(Of Button)(details, "butAdd")))
+        Assert.True(details.Visible)
         Assert.Equal("Main", list.Items.Cast(Of ListViewItem).Single().Text)
         Assert.Equal("Main", ClassUtils.LoadEncodersList("Plugin_Encoders_List.xml").Single().encoderName)
         TestHost.Find(Of TextBox)(details, "txtPort").Text = "8000"
@@ -73,14 +74,19 @@ Public Class PluginTests
         panel.FindForm().Dispose()
     End Sub
 
-    <Fact> Public Sub WindowModeHoldsThePanelInItsFormAndDockedModeHandsItOut()
+    <Fact> Public Sub WindowModeHoldsThePanelInAFormThatHidesOnCloseAndClosesOnExitAndDockedModeHandsItOut()
         Dim host As New TestHost()
         host.SaveSetting("PluginEncoder", "Window", "True")
         Dim plugin As IPlugin = host.Load()
         Assert.Null(CObj(plugin).LoadGUI())
         Dim window As EncoderForm = TestHost.OpenForm(Of EncoderForm)()
         Assert.IsType(Of EncoderControl)(window.Controls(0))
-        window.Dispose()
+        window.Close()
+        Assert.False(window.Visible Or window.IsDisposed)
+        Dim exiting As New ComponentModel.CancelEventArgs()
+        Application.Exit(exiting)
+        Assert.False(exiting.Cancel)
+        Assert.True(window.IsDisposed)
 
         Assert.IsType(Of EncoderControl)(CObj(New TestHost().Load()).LoadGUI())
     End Sub
