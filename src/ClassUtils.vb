@@ -47,7 +47,7 @@ Public Class ClassUtils
             End Using
             Return True
         Catch ex As Exception
-            MsgBox(ex.Message, 16, PluginFileName)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, PluginFileName)
             Return False
         End Try
     End Function

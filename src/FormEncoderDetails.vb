@@ -172,7 +172,7 @@ Partial Public Class FormEncoderDetails
 		Try
 			newEncoder.serverPort = CInt(txtPort.Text)
 		Catch ex As Exception
-			MsgBox("Port: " & ex.Message, 16, PluginFileName)
+			MsgBox("Port: " & ex.Message, MsgBoxStyle.Critical, PluginFileName)
 			Return
 		End Try
 		newEncoder.serverPass = txtPass.Text

@@ -77,8 +77,7 @@ Public Class PluginEncoder
         If SepWindow Then
             encForm.Show()
         Else
-            ' 64 is the information icon style.
-            MsgBox("This plugin has no main interface.", 64, PluginFileName)
+            MsgBox("This plugin has no main interface.", MsgBoxStyle.Information, PluginFileName)
         End If
     End Sub
 
