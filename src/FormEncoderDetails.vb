@@ -1,5 +1,5 @@
 Partial Public Class FormEncoderDetails
-	Private mastForm As New EncoderControl
+	Private mastForm As EncoderControl
 	''' <summary>
 	''' -1 means a new encoder; any other value is an index into Var.EncoderList.
 	''' </summary>
@@ -225,8 +225,7 @@ Partial Public Class FormEncoderDetails
 	End Sub
 
 	Private Sub comboEncoder_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboEncoder.SelectedIndexChanged
-		Dim theString As String = comboEncoder.SelectedItem.ToString()
-		Select Case theString
+		Select Case comboEncoder.SelectedItem.ToString()
 			Case "MP3 Lame"
 				comboBitrate.Enabled = True
 				txtSampleRate.Enabled = True
